@@ -669,6 +669,35 @@ Public Class KeisokuMain
 
     End Sub
 
+    'サーバー応答処理(受信スレッド)
+    Private Sub ServerReturn(ByVal msg As String)
+        Dim tmpLine As String
+        Dim tmpCmd() As String
+
+        For Each tmpLine In Split(msg, vbLf)
+            tmpCmd = Split(Replace(tmpLine, vbCr, ""), " ")
+            If tmpCmd(0) = "PING" Then
+                ircSendMessage("PONG " & Mid(Replace(tmpLine, vbCr, ""), 6) & vbCrLf)
+            ElseIf UBound(tmpCmd) > 0 Then
+                Select Case tmpCmd(1)
+                    Case "JOIN"
+                        'チャンネル参加完了
+                        If tmpCmd(0).StartsWith(":KEISOKU_EX" & strNickNo & "!") Then
+                            BeginInvoke(New PingTimerStartDelegate(AddressOf ircPingTimer.Start))
+                            BeginInvoke(New SetBtnCtrlDelegate(AddressOf SetBtnMode), New Object() {1})
+                            Delgate_SndMsgBox("")
+                        End If
+                    Case "433"
+                        'ニックネーム使用中
+                        strNickNo += 1
+                        strNickName = "NICK KEISOKU_EX" & strNickNo & Chr(13)
+                        ircSendMessage(strNickName)
+                        ircSendMessage(strJoinChannel)
+                End Select
+            End If
+        Next
+    End Sub
+
     '三つ巴受信処理
     Private Sub CheckRecMsg(ByVal msg As String)
         Dim star_pos As Integer

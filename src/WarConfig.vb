@@ -74,13 +74,13 @@ Public Class WarConfig
 
         '構造体と表示メイン画面にセット
         '侵攻側
-        KeisokuMain.Att_dat.f_count = att_total
-        KeisokuMain.Att_dat.h_count = hyouka_ko
+        KeisokuMain.Att_dat.set_f_count(att_total)
+        KeisokuMain.Att_dat.set_h_count(hyouka_ko)
         KeisokuMain.att_hyo_btn.Text = "兵糧 - " & hyouka_ko
 
         '防衛側
-        KeisokuMain.Def_dat.f_count = def_total
-        KeisokuMain.Def_dat.h_count = hyouka_otu
+        KeisokuMain.Def_dat.set_f_count(def_total)
+        KeisokuMain.Def_dat.set_h_count(hyouka_otu)
         KeisokuMain.def_hyo_btn.Text = "兵糧 - " & hyouka_otu
 
         ' The time is 15 minutes when the strengths differ by more than 4, otherwise 20. For
@@ -96,12 +96,12 @@ Public Class WarConfig
         End If
 
         '侵攻側大将数
-        KeisokuMain.Att_dat.t_count = att_king
+        KeisokuMain.Att_dat.set_t_count(att_king)
 
         KeisokuMain.att_boss_btn.Text = "大将 - " & att_king
 
         '防衛側大将数
-        KeisokuMain.Def_dat.t_count = def_king
+        KeisokuMain.Def_dat.set_t_count(def_king)
 
         KeisokuMain.def_boss_btn.Text = "大将 - " & def_king
 
@@ -126,9 +126,9 @@ Public Class WarConfig
             KeisokuMain.war_place.Text = FieldWar_tab(FieldWar_ListBox.SelectedIndex) & "　戦地：" & FieldWar_ListBox.SelectedIndex + 1
         End If
 
-        KeisokuMain.Att_dat.name = AttCountry_ListBox.SelectedItem
+        KeisokuMain.Att_dat.set_name(AttCountry_ListBox.SelectedItem)
 
-        KeisokuMain.Def_dat.name = DefCountry_ListBox.SelectedItem
+        KeisokuMain.Def_dat.set_name(DefCountry_ListBox.SelectedItem)
 
         KeisokuMain.AttGroupe.Text = AttCountry_ListBox.SelectedItem & "－" & AttTotal_TextBox.Text
         KeisokuMain.DefGroupe.Text = DefCountry_ListBox.SelectedItem & "－" & DefTotal_TextBox.Text
@@ -146,22 +146,22 @@ Public Class WarConfig
     Private Sub WarConfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '設定済みの情報設定
-        AttTotal_TextBox.Text = WindowsApplication1.KeisokuMain.Att_dat.f_count
-        AttHyourou_TextBox.Text = WindowsApplication1.KeisokuMain.Att_dat.h_count
-        DefTotal_TextBox.Text = WindowsApplication1.KeisokuMain.Def_dat.f_count
-        DefHyourou_TextBox.Text = WindowsApplication1.KeisokuMain.Def_dat.h_count
+        AttTotal_TextBox.Text = WindowsApplication1.KeisokuMain.Att_dat.get_f_count()
+        AttHyourou_TextBox.Text = WindowsApplication1.KeisokuMain.Att_dat.get_h_count()
+        DefTotal_TextBox.Text = WindowsApplication1.KeisokuMain.Def_dat.get_f_count()
+        DefHyourou_TextBox.Text = WindowsApplication1.KeisokuMain.Def_dat.get_h_count()
 
         '国名
-        If Not (WindowsApplication1.KeisokuMain.Att_dat.name = "未定義") Then
+        If Not (WindowsApplication1.KeisokuMain.Att_dat.get_name() = "未定義") Then
             ' "未定義" marks a side with no country yet. The attacking side then defaults to 魏 and
             ' the defending side to 呉.
-            AttCountry_ListBox.Text = WindowsApplication1.KeisokuMain.Att_dat.name
+            AttCountry_ListBox.Text = WindowsApplication1.KeisokuMain.Att_dat.get_name()
         Else
             AttCountry_ListBox.Text = "魏"
         End If
 
-        If Not (WindowsApplication1.KeisokuMain.Def_dat.name = "未定義") Then
-            DefCountry_ListBox.Text = WindowsApplication1.KeisokuMain.Def_dat.name
+        If Not (WindowsApplication1.KeisokuMain.Def_dat.get_name() = "未定義") Then
+            DefCountry_ListBox.Text = WindowsApplication1.KeisokuMain.Def_dat.get_name()
         Else
             DefCountry_ListBox.Text = "呉"
         End If
