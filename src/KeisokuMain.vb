@@ -201,7 +201,7 @@ Public Class KeisokuMain
             If WinType = 0 Then
                 ircSendPrivMessage("＠－－－戦闘結果－－－＠")
                 ircSendPrivMessage("勝利者　：　引き分け")
-                ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_time, 2) & "分" & Microsoft.VisualBasic.Right(war_time, 2) & "秒")
+                ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_end_time, 2) & "分" & Microsoft.VisualBasic.Right(war_end_time, 2) & "秒")
                 ircSendPrivMessage("勝利要因：　勝負つかず")
             Else
                 ircSendPrivMessage("＠－－－戦闘結果－－－＠")
@@ -218,7 +218,7 @@ Public Class KeisokuMain
 
                     ircSendPrivMessage("＠－－－戦闘結果－－－＠")
                     ircSendPrivMessage("勝利者　：　" & tmp_str)
-                    ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_time, 2) & "分" & Microsoft.VisualBasic.Right(war_time, 2) & "秒")
+                    ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_end_time, 2) & "分" & Microsoft.VisualBasic.Right(war_end_time, 2) & "秒")
                     ircSendPrivMessage("勝利要因：　時間切れ")
                 Case 1
                     ircSendPrivMessage("＠－－－戦闘結果－－－＠")
@@ -235,7 +235,7 @@ Public Class KeisokuMain
                         ircSendPrivMessage("戦闘場所：" & war_place.Text)
                         ircSendPrivMessage("対戦国：" & WarResult_Text)
                         ircSendPrivMessage("勝利国　：　" & Microsoft.VisualBasic.Left(DefGroupe.Text, 1))
-                        ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_time, 2) & "分" & Microsoft.VisualBasic.Right(war_time, 2) & "秒")
+                        ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_end_time, 2) & "分" & Microsoft.VisualBasic.Right(war_end_time, 2) & "秒")
                         ircSendPrivMessage("勝利要因：" & Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "の防衛成功")
                     ElseIf Att_dat.get_h_count() > Def_dat.get_h_count() Then
                         '勝利国：侵攻側
@@ -243,7 +243,7 @@ Public Class KeisokuMain
                         ircSendPrivMessage("戦闘場所：" & war_place.Text)
                         ircSendPrivMessage("対戦国：" & WarResult_Text)
                         ircSendPrivMessage("勝利国　：　" & Microsoft.VisualBasic.Left(AttGroupe.Text, 1))
-                        ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_time, 2) & "分" & Microsoft.VisualBasic.Right(war_time, 2) & "秒")
+                        ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_end_time, 2) & "分" & Microsoft.VisualBasic.Right(war_end_time, 2) & "秒")
                         ircSendPrivMessage("勝利要因：" & Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "の侵攻成功")
                     Else
                         '勝利国：防衛側
@@ -251,7 +251,7 @@ Public Class KeisokuMain
                         ircSendPrivMessage("戦闘場所：" & war_place.Text)
                         ircSendPrivMessage("対戦国：" & WarResult_Text)
                         ircSendPrivMessage("勝利国　：　" & Microsoft.VisualBasic.Left(DefGroupe.Text, 1))
-                        ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_time, 2) & "分" & Microsoft.VisualBasic.Right(war_time, 2) & "秒")
+                        ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_end_time, 2) & "分" & Microsoft.VisualBasic.Right(war_end_time, 2) & "秒")
                         ircSendPrivMessage("勝利要因：" & Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "の防衛成功")
                     End If
 
@@ -365,6 +365,7 @@ Public Class KeisokuMain
             MainTaime_Label.Text = Mid(counter.Elapsed.ToString, 4, 5)
             Dim c_time As String = Microsoft.VisualBasic.Left(MainTaime_Label.Text, 2)
             If c_time = war_time Then
+                war_end_time = MainTaime_Label.Text
                 Check_WarResult(WarTab.SelectedIndex, 0, "戦闘時間終了")
             Else
                 If mintCheck <> c_time Then
@@ -712,7 +713,7 @@ Public Class KeisokuMain
             If strArray.Length = 2 Then
                 Select Case strArray(0)
                     Case "魏"
-                        If strArray(1).IndexOf("大将死") <> -1 Then
+                        If strArray(1).IndexOf(Msg_T_RefText) <> -1 Then
                             res = Gi_Mitu_dat.Del_T_Count()
                             Dim ar As IAsyncResult
                             ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Gi_Mitu_dat.Get_T_Count(), 0})
@@ -727,14 +728,14 @@ Public Class KeisokuMain
                                     Check_WarResult(WarTab.SelectedIndex, 1, Get_MituWinCountry())
                                 End If
                             End If
-                        ElseIf strArray(1).IndexOf("兵糧死") <> -1 Then
+                        ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
                             res = Gi_Mitu_dat.Del_H_Count()
                             Dim ar As IAsyncResult
                             ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Gi_Mitu_dat.Get_H_Count(), 1})
                             ircSendPrivMessage("＠魏兵糧残り：" & Gi_Mitu_dat.Get_H_Count().ToString & "です")
                         End If
                     Case "呉"
-                        If strArray(1).IndexOf("大将死") <> -1 Then
+                        If strArray(1).IndexOf(Msg_T_RefText) <> -1 Then
                             res = Go_Mitu_dat.Del_T_Count()
                             Dim ar As IAsyncResult
                             ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Go_Mitu_dat.Get_T_Count(), 2})
@@ -748,14 +749,14 @@ Public Class KeisokuMain
                                     Check_WarResult(WarTab.SelectedIndex, 1, Get_MituWinCountry())
                                 End If
                             End If
-                        ElseIf strArray(1).IndexOf("兵糧死") <> -1 Then
+                        ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
                             res = Go_Mitu_dat.Del_H_Count()
                             Dim ar As IAsyncResult
                             ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Go_Mitu_dat.Get_H_Count(), 3})
                             ircSendPrivMessage("＠呉兵糧残り：" & Go_Mitu_dat.Get_H_Count().ToString & "です")
                         End If
                     Case "蜀"
-                        If strArray(1).IndexOf("大将死") <> -1 Then
+                        If strArray(1).IndexOf(Msg_T_RefText) <> -1 Then
                             res = Syk_Mitu_dat.Del_T_Count()
                             Dim ar As IAsyncResult
                             ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Syk_Mitu_dat.Get_T_Count(), 4})
@@ -769,7 +770,7 @@ Public Class KeisokuMain
                                     Check_WarResult(WarTab.SelectedIndex, 1, Get_MituWinCountry())
                                 End If
                             End If
-                        ElseIf strArray(1).IndexOf("兵糧死") <> -1 Then
+                        ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
                             res = Syk_Mitu_dat.Del_H_Count()
                             Dim ar As IAsyncResult
                             ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Syk_Mitu_dat.Get_H_Count(), 5})
@@ -1049,7 +1050,23 @@ Public Class KeisokuMain
     End Sub
 
     Private Sub ClrWarConfig_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ClrWarConfig_btn.Click
+        '戦闘設定を起動時の状態に戻す
+        InitWarDat()
+        Att_dat.set_t_count(0)
+        Def_dat.set_t_count(0)
+        Att_dat.set_name("未定義")
+        Def_dat.set_name("未定義")
+        war_time = Nothing
 
+        att_boss_btn.Text = "大将 - 0"
+        att_hyo_btn.Text = "兵糧 - 0"
+        def_boss_btn.Text = "大将 - 0"
+        def_hyo_btn.Text = "兵糧 - 0"
+        war_place.Text = "戦闘場所"
+        war_type.Text = "タイプ"
+        AttGroupe.Text = "侵攻国"
+        DefGroupe.Text = "防衛国"
+        WarTime_Label.Text = "時間"
     End Sub
 
     Private Sub SndMsgBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SndMsgBox.KeyDown
@@ -1223,6 +1240,7 @@ Public Class KeisokuMain
     Private Sub Mitu_Start_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mitu_Start_Btn.Click
         warType_fg = WAR_MITUDOMOE
         war_time = "30"
+        Dim tmp_str As String
         WarTime_Label.Text = "30分"
 
         Select Case Count_Status
@@ -1274,7 +1292,11 @@ Public Class KeisokuMain
 
                 ircSendPrivMessage("＠勝負あり！")
 
-                Check_WarResult(WarTab.SelectedIndex, 1, "勝利要因いれてね")
+                MituResult.ShowDialog(Me)
+                tmp_str = MituResult.Get_Result()
+                MituResult.Dispose()
+
+                Check_WarResult(WarTab.SelectedIndex, 1, tmp_str)
 
                 'ボタン設定　Text:開　始
                 Mitu_Start_Btn.Text = "開　始"

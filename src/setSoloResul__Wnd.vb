@@ -9,6 +9,7 @@ Public Class setSoloResulｔ_Wnd
     Private Sub commit_SoloWin_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles commit_SoloWin.Click
         If Att_Menber.Checked = False And Def_Menber.Checked = False Then
             MsgBox("勝利者がチェックされていません！")
+            Exit Sub
         End If
         Me.Close()
     End Sub
