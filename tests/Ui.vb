@@ -34,8 +34,9 @@ Friend Module Ui
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
         t.Start()
-        t.Join()
+        If Not t.Join(TimeSpan.FromMinutes(3)) Then Throw New TimeoutException("the form is stuck, maybe in a dialog")
         If err IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(err).Throw()
     End Sub
 
@@ -87,6 +88,29 @@ Friend Module Ui
         Assert.True(Pump(Function() Forms.KeisokuMain.Start_btn.Enabled))
         Return srv
     End Function
+    ''' <summary>戦闘設定 → 決定 with 魏 attacking 呉 in the first city; each side: strength, rations, commanders.</summary>
+    Public Sub Configure(ByVal att() As Integer, ByVal def() As Integer)
+        Forms.KeisokuMain.戦闘設定ToolStripMenuItem.PerformClick()
+        With Forms.WarConfig
+            .AttCountry_ListBox.SelectedIndex = 0
+            .DefCountry_ListBox.SelectedIndex = 1
+            .AttTotal_TextBox.Text = att(0)
+            .AttHyourou_TextBox.Text = att(1)
+            .AttKing_TextBox.Text = att(2)
+            .DefTotal_TextBox.Text = def(0)
+            .DefHyourou_TextBox.Text = def(1)
+            .DefKing_TextBox.Text = def(2)
+            .CityWar_ListBox.SelectedIndex = 0
+            .ConfigSet_Btn.PerformClick()
+        End With
+    End Sub
+
+    ''' <summary>Presses start and waits out the 5 … 1 countdown.</summary>
+    Public Sub StartBattle(ByVal srv As FakeIrc, ByVal startBtn As Button)
+        startBtn.PerformClick()
+        srv.WaitFor("＠戦闘開始！")
+    End Sub
+
 End Module
 
 Friend Class FakeIrc
