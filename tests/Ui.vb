@@ -26,11 +26,14 @@ Friend Module Ui
                                     body()
                                 Catch ex As Exception
                                     err = ex
-                                Finally
+                                End Try
+                                Try
                                     Forms.KeisokuMain.RecThread_Stat = "0"
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                         f.Dispose()
                                     Next
+                                Catch ex As Exception
+                                    If err Is Nothing Then err = ex
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
