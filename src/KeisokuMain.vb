@@ -654,7 +654,8 @@ Public Class KeisokuMain
 
                         End If
 
-                        System.Windows.Forms.Application.DoEvents()
+                        '受信スレッドでDoEventsを呼ぶとMonoのX11ドライバがUIスレッドと競合して固まるため待つだけにする
+                        Thread.Sleep(10)
 
                     Loop While RecThread_Stat = 1
 
