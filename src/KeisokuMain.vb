@@ -787,7 +787,7 @@ Public Class KeisokuMain
         Dim snd(256) As Byte
         Dim sndMsg As String
 
-        sndMsg = "PRIVMSG " & ircChannelAdd & SndMsgBox.Text & vbCrLf
+        sndMsg = "PRIVMSG " & ircChannelAdd & ":" & SndMsgBox.Text & vbCrLf
 
         SndMsgBox.Text = ""
         ircSendMessage(sndMsg)
@@ -966,7 +966,7 @@ Public Class KeisokuMain
     Private Sub ircSendPrivMessage(ByVal SndMessage As String)
         Dim snd(256) As Byte
 
-        SndMessage = "PRIVMSG " & ircChannelAdd & SndMessage & vbCrLf
+        SndMessage = "PRIVMSG " & ircChannelAdd & ":" & SndMessage & vbCrLf
 
         snd = System.Text.Encoding.Default.GetBytes(SndMessage)
 

@@ -9,14 +9,14 @@ Public Class BattleTests
                 main.Start_btn.PerformClick()
                 srv.WaitFor("＠成都（SkaraBrae)：魏VS呉")
                 For Each n In {"5", "4", "3", "2", "1"}
-                    Assert.EndsWith(" " & n, srv.WaitFor("PRIVMSG"))
+                    Assert.EndsWith(" :" & n, srv.WaitFor("PRIVMSG"))
                 Next
                 srv.WaitFor("＠戦闘開始！")
                 Assert.True(main.att_boss_btn.Enabled)
                 main.Start_btn.PerformClick()
                 srv.WaitFor("＠計測を中断しました")
                 main.Start_btn.PerformClick()
-                srv.WaitFor(" 5")
+                srv.WaitFor(" :5")
                 main.Start_btn.PerformClick()
                 srv.WaitFor("＠カウントダウンを中断しました")
                 Assert.Equal("開　始", main.Start_btn.Text)

@@ -23,7 +23,9 @@ Public Class MainFormTests
         Run(Sub()
                 Dim main = Forms.KeisokuMain
                 Connect()
+                AnswerMsgBox(DialogResult.OK)
                 main.切断ToolStripMenuItem.PerformClick()
+                Pump(Function() LastMsgBox IsNot Nothing, 3) ' the aborted receive thread may report it in a box
                 Assert.False(main.objTcpClient.Connected)
                 Assert.False(main.Start_btn.Enabled Or main.SndMsgBox.Enabled)
                 Assert.Equal("未接続", main.SndMsgBox.Text)
@@ -35,14 +37,14 @@ Public Class MainFormTests
         Run(Sub()
                 Dim main = Forms.KeisokuMain
                 Dim srv = Connect()
-                main.SndMsgBox.Text = "よろしく"
+                main.SndMsgBox.Text = "よろしく お願いします"
                 GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) _
                     .Invoke(main.SndMsgBox, New Object() {New KeyEventArgs(Keys.Enter)})
-                Assert.Equal("PRIVMSG #sangoku@ymt よろしく", srv.WaitFor("PRIVMSG"))
+                Assert.Equal("PRIVMSG #sangoku@ymt :よろしく お願いします", srv.WaitFor("PRIVMSG"))
                 Assert.Equal("", main.SndMsgBox.Text)
-                main.SndMsgBox.Text = "了解"
+                main.SndMsgBox.Text = "了 解"
                 main.msgSendBtn.PerformClick()
-                Assert.Equal("PRIVMSG #sangoku@ymt 了解", srv.WaitFor("PRIVMSG"))
+                Assert.Equal("PRIVMSG #sangoku@ymt :了 解", srv.WaitFor("PRIVMSG"))
             End Sub)
     End Sub
 

@@ -28,7 +28,9 @@ Friend Module Ui
                                     err = ex
                                 End Try
                                 Try
+                                    ' The receive loop ends before the forms go, or it reports their loss in a message box.
                                     Forms.KeisokuMain.RecThread_Stat = "0"
+                                    If Forms.KeisokuMain.workerThread IsNot Nothing Then Forms.KeisokuMain.workerThread.Join(5000)
                                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                                         f.Dispose()
                                     Next
