@@ -1241,8 +1241,8 @@ Public Class KeisokuMain
     Private Sub Mitu_Start_Btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Mitu_Start_Btn.Click
         warType_fg = WAR_MITUDOMOE
         war_time = "30"
-        Dim tmp_str As String
         WarTime_Label.Text = "30分"
+        Dim tmp_str As String
 
         Select Case Count_Status
             Case "待機中"
