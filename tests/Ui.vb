@@ -189,9 +189,4 @@ Friend Class FakeIrc
         Dim b() As Byte = If(enc, Text.Encoding.ASCII).GetBytes(line & vbCrLf)
         Client.GetStream().Write(b, 0, b.Length)
     End Sub
-
-    Public Sub Close()
-        Client.Close()
-        Listener.Stop()
-    End Sub
 End Class
