@@ -63,14 +63,37 @@ Public Class WarConfig
             Exit Sub
         End If
 
-        ' The KeyPress handlers let only digits and backspace through. A digit string beyond the
-        ' Integer range throws here.
-        att_total = Integer.Parse(AttTotal_TextBox.Text)
-        hyouka_ko = Integer.Parse(AttHyourou_TextBox.Text)
-        def_total = Integer.Parse(DefTotal_TextBox.Text)
-        hyouka_otu = Integer.Parse(DefHyourou_TextBox.Text)
-        att_king = Integer.Parse(AttKing_TextBox.Text)
-        def_king = Integer.Parse(DefKing_TextBox.Text)
+        ' The KeyPress handlers let only digits and backspace through. Pasted text or a digit
+        ' string beyond the Integer range shows the error, and the dialog stays.
+        Try
+            att_total = Integer.Parse(AttTotal_TextBox.Text)
+            hyouka_ko = Integer.Parse(AttHyourou_TextBox.Text)
+            def_total = Integer.Parse(DefTotal_TextBox.Text)
+            hyouka_otu = Integer.Parse(DefHyourou_TextBox.Text)
+            att_king = Integer.Parse(AttKing_TextBox.Text)
+            def_king = Integer.Parse(DefKing_TextBox.Text)
+        Catch ex As Exception
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
+
+        ' A missing place exits before anything is written to KeisokuMain.
+        If CityWarCheck.Checked Then
+            '入力チェック
+            If CityWar_ListBox.SelectedIndex = -1 Then
+                MsgBox("市街戦の設定がされていません！")
+                Exit Sub
+            End If
+            KeisokuMain.war_type.Text = "市街戦"
+            KeisokuMain.war_place.Text = CityWar_ListBox.SelectedItem
+        Else
+            If FieldWar_ListBox.SelectedIndex = -1 Then
+                MsgBox("野戦の設定がされていません！")
+                Exit Sub
+            End If
+            KeisokuMain.war_type.Text = "野戦"
+            KeisokuMain.war_place.Text = FieldWar_tab(FieldWar_ListBox.SelectedIndex) & "　戦地：" & FieldWar_ListBox.SelectedIndex + 1
+        End If
 
         '構造体と表示メイン画面にセット
         '侵攻側
@@ -105,26 +128,6 @@ Public Class WarConfig
 
         KeisokuMain.def_boss_btn.Text = "大将 - " & def_king
 
-
-        ' By this point the strengths, rations, time and commander counts are already written to
-        ' KeisokuMain. Exiting here leaves those set while the names and place keep their old
-        ' values.
-        If CityWarCheck.Checked Then
-            '入力チェック
-            If CityWar_ListBox.SelectedIndex = -1 Then
-                MsgBox("市街戦の設定がされていません！")
-                Exit Sub
-            End If
-            KeisokuMain.war_type.Text = "市街戦"
-            KeisokuMain.war_place.Text = CityWar_ListBox.SelectedItem
-        Else
-            If FieldWar_ListBox.SelectedIndex = -1 Then
-                MsgBox("野戦の設定がされていません！")
-                Exit Sub
-            End If
-            KeisokuMain.war_type.Text = "野戦"
-            KeisokuMain.war_place.Text = FieldWar_tab(FieldWar_ListBox.SelectedIndex) & "　戦地：" & FieldWar_ListBox.SelectedIndex + 1
-        End If
 
         KeisokuMain.Att_dat.set_name(AttCountry_ListBox.SelectedItem)
 
