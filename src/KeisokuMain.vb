@@ -806,12 +806,12 @@ Public Class KeisokuMain
 
         For i = 1 To k
 
-            If Asc(Mid(strJISText, i, 1)) = ESC And Asc(Mid(strJISText, i + 1, 1)) = &H24 And Asc(Mid(strJISText, i + 2, 1)) = &H42 Then
+            If Asc(Mid(strJISText, i, 1)) = ESC AndAlso Asc(Mid(strJISText, i + 1, 1)) = &H24 AndAlso Asc(Mid(strJISText, i + 2, 1)) = &H42 Then
                 i = i + 3
                 hankaku_fg = True
             End If
 
-            If Asc(Mid(strJISText, i, 1)) = ESC And Asc(Mid(strJISText, i + 1, 1)) = &H28 And Asc(Mid(strJISText, i + 2, 1)) = &H42 Then
+            If Asc(Mid(strJISText, i, 1)) = ESC AndAlso Asc(Mid(strJISText, i + 1, 1)) = &H28 AndAlso Asc(Mid(strJISText, i + 2, 1)) = &H42 Then
                 i = i + 3
                 hankaku_fg = False
             End If

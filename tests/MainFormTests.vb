@@ -58,6 +58,7 @@ Public Class MainFormTests
                 For i = 1 To 40
                     srv.Send(":irc.localhost 372 KEISOKU_EX0 :- line " & i)
                 Next
+                srv.Send(":player!p@localhost PRIVMSG #sangoku@ymt :a :b") ' a one-character piece between " :"
                 srv.Send(":player!p@localhost PRIVMSG #sangoku@ymt :魏の準備完了です", Text.Encoding.GetEncoding("iso-2022-jp"))
                 Assert.True(Pump(Function() Forms.DebugWind.DebugText.Text.Contains("魏の準備完了です")), Forms.DebugWind.DebugText.Text)
                 main.デバッグ窓ToolStripMenuItem.PerformClick()
