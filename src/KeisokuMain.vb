@@ -1246,15 +1246,19 @@ Public Class KeisokuMain
 
         Select Case Count_Status
             Case "待機中"
+                Try
+                    Gi_Mitu_dat.Set_T_Count(Integer.Parse(Mitu_Gi_T.Text))
+                    Gi_Mitu_dat.Set_H_Count(Integer.Parse(Mitu_Gi_H.Text))
 
-                Gi_Mitu_dat.Set_T_Count(Integer.Parse(Mitu_Gi_T.Text))
-                Gi_Mitu_dat.Set_H_Count(Integer.Parse(Mitu_Gi_H.Text))
+                    Go_Mitu_dat.Set_T_Count(Integer.Parse(Mitu_Go_T.Text))
+                    Go_Mitu_dat.Set_H_Count(Integer.Parse(Mitu_Go_H.Text))
 
-                Go_Mitu_dat.Set_T_Count(Integer.Parse(Mitu_Go_T.Text))
-                Go_Mitu_dat.Set_H_Count(Integer.Parse(Mitu_Go_H.Text))
-
-                Syk_Mitu_dat.Set_T_Count(Integer.Parse(Mitu_Syk_T.Text))
-                Syk_Mitu_dat.Set_H_Count(Integer.Parse(Mitu_Syk_H.Text))
+                    Syk_Mitu_dat.Set_T_Count(Integer.Parse(Mitu_Syk_T.Text))
+                    Syk_Mitu_dat.Set_H_Count(Integer.Parse(Mitu_Syk_H.Text))
+                Catch ex As Exception
+                    MsgBox(ex.Message)
+                    Exit Sub
+                End Try
 
                 Mitu_res_cnt = 3
 

@@ -42,6 +42,20 @@ Public Class MituTests
     End Sub
 
     <Fact>
+    Public Sub AnEmptyCountShowsAMessageAndDoesNotStart()
+        Run(Sub()
+                Dim main = Forms.KeisokuMain
+                Dim srv = Connect()
+                main.WarTab.SelectedIndex = 2
+                main.Mitu_Go_H.Text = ""
+                AnswerMsgBox(DialogResult.OK)
+                main.Mitu_Start_Btn.PerformClick()
+                Assert.NotNull(LastMsgBox)
+                Assert.DoesNotContain("＠三つ巴", srv.Drain())
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub ReactionWordsSetInTheDialogAreTheOnesMatched()
         Run(Sub()
                 Dim main = Forms.KeisokuMain
