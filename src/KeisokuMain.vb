@@ -197,7 +197,7 @@ Public Class KeisokuMain
         Dim tmp_str As String
         Dim Deli_Char() As String
 
-        If WarType = WAR_SHUUDAN Then
+        If WarType = WAR_IKKIUTI Then
             If WinType = 0 Then
                 ircSendPrivMessage("＠－－－戦闘結果－－－＠")
                 ircSendPrivMessage("勝利者　：　引き分け")
@@ -209,7 +209,7 @@ Public Class KeisokuMain
                 ircSendPrivMessage("戦闘時間：" & Microsoft.VisualBasic.Left(war_end_time, 2) & "分" & Microsoft.VisualBasic.Right(war_end_time, 2) & "秒")
                 ircSendPrivMessage("勝利要因：　討ち取り")
             End If
-        ElseIf WarType = 2 Then
+        ElseIf WarType = WAR_MITUDOMOE Then
             Select Case WinType
                 Case 0
                     MituResult.ShowDialog(Me)
@@ -366,7 +366,7 @@ Public Class KeisokuMain
             Dim c_time As String = Microsoft.VisualBasic.Left(MainTaime_Label.Text, 2)
             If c_time = war_time Then
                 war_end_time = MainTaime_Label.Text
-                Check_WarResult(WarTab.SelectedIndex, 0, "戦闘時間終了")
+                Check_WarResult(warType_fg, 0, "戦闘時間終了")
             Else
                 If mintCheck <> c_time Then
                     mintCheck = c_time
@@ -418,7 +418,7 @@ Public Class KeisokuMain
         Count_Status = "待機中"
 
         '占領処理解除
-        If WarTab.SelectedIndex = 0 Then
+        If warType_fg = WAR_SHUUDAN Then
 
             If att_ocu_counter.IsRunning = True Then
                 att_ocu_counter.Stop()
@@ -473,7 +473,7 @@ Public Class KeisokuMain
             If att_ocu_time.Text = OCCUPIDE_TIME Then
                 war_end_time = MainTaime_Label.Text
                 ircSendPrivMessage(Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "が占領完了！＠")
-                Check_WarResult(WarTab.SelectedIndex, 1, Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "の占領勝ち")
+                Check_WarResult(warType_fg, 1, Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "の占領勝ち")
             End If
         End If
 
@@ -486,7 +486,7 @@ Public Class KeisokuMain
             If def_ocu_time.Text = OCCUPIDE_TIME Then
                 war_end_time = MainTaime_Label.Text
                 ircSendPrivMessage(Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "が占領完了！＠")
-                Check_WarResult(WarTab.SelectedIndex, 1, Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "の占領勝ち")
+                Check_WarResult(warType_fg, 1, Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "の占領勝ち")
             End If
         End If
 
@@ -726,7 +726,7 @@ Public Class KeisokuMain
                                 Mitu_res_cnt -= 1
                                 If Mitu_res_cnt = 1 Then
                                     war_end_time = MainTaime_Label.Text
-                                    Check_WarResult(WarTab.SelectedIndex, 1, Get_MituWinCountry())
+                                    Check_WarResult(warType_fg, 1, Get_MituWinCountry())
                                 End If
                             End If
                         ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
@@ -747,7 +747,7 @@ Public Class KeisokuMain
                                 Mitu_res_cnt -= 1
                                 If Mitu_res_cnt = 1 Then
                                     war_end_time = MainTaime_Label.Text
-                                    Check_WarResult(WarTab.SelectedIndex, 1, Get_MituWinCountry())
+                                    Check_WarResult(warType_fg, 1, Get_MituWinCountry())
                                 End If
                             End If
                         ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
@@ -768,7 +768,7 @@ Public Class KeisokuMain
                                 Mitu_res_cnt -= 1
                                 If Mitu_res_cnt = 1 Then
                                     war_end_time = MainTaime_Label.Text
-                                    Check_WarResult(WarTab.SelectedIndex, 1, Get_MituWinCountry())
+                                    Check_WarResult(warType_fg, 1, Get_MituWinCountry())
                                 End If
                             End If
                         ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
@@ -1012,7 +1012,7 @@ Public Class KeisokuMain
         If Att_dat.del_t_count = 0 Then
             war_end_time = MainTaime_Label.Text
             att_boss_btn.Text = "大将 - " & Att_dat.get_t_count
-            Check_WarResult(WarTab.SelectedIndex, 2, Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "が大将討ち取り")
+            Check_WarResult(warType_fg, 2, Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "が大将討ち取り")
         Else
             att_boss_btn.Text = "大将 - " & Att_dat.get_t_count
             ircSendPrivMessage(Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "＠大将残り－" & Att_dat.get_t_count)
@@ -1023,7 +1023,7 @@ Public Class KeisokuMain
         If Def_dat.del_t_count = 0 Then
             war_end_time = MainTaime_Label.Text
             def_boss_btn.Text = "大将 - " & Def_dat.get_t_count
-            Check_WarResult(WarTab.SelectedIndex, 2, Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "が大将討ち取り")
+            Check_WarResult(warType_fg, 2, Microsoft.VisualBasic.Left(AttGroupe.Text, 1) & "が大将討ち取り")
         Else
             def_boss_btn.Text = "大将 - " & Def_dat.get_t_count
             ircSendPrivMessage(Microsoft.VisualBasic.Left(DefGroupe.Text, 1) & "＠大将残り－" & Def_dat.get_t_count)
@@ -1167,7 +1167,7 @@ Public Class KeisokuMain
                 tmp_str = setSoloResulｔ_Wnd.Get_Result()
                 setSoloResulｔ_Wnd.Dispose()
 
-                Check_WarResult(WarTab.SelectedIndex, 1, tmp_str)
+                Check_WarResult(warType_fg, 1, tmp_str)
 
                 'ボタン設定　Text:開　始
                 Solo_Start_Btn.Text = "開　始"
@@ -1301,7 +1301,7 @@ Public Class KeisokuMain
                 tmp_str = MituResult.Get_Result()
                 MituResult.Dispose()
 
-                Check_WarResult(WarTab.SelectedIndex, 1, tmp_str)
+                Check_WarResult(warType_fg, 1, tmp_str)
 
                 'ボタン設定　Text:開　始
                 Mitu_Start_Btn.Text = "開　始"

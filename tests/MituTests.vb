@@ -34,6 +34,7 @@ Public Class MituTests
                 srv.WaitFor("＠魏大将残り：0です")
                 srv.WaitFor("魏＠撤退願います！！")
                 Assert.True(Pump(Function() main.Mitu_Gi_T.Text = "0"))
+                main.WarTab.SelectedIndex = 0 ' the result follows the running battle, not the tab in view
                 Player(srv, "呉＠大将死")
                 srv.WaitFor("呉＠撤退願います！！")
                 Assert.EndsWith("勝利者　：　蜀", srv.WaitFor("勝利者"))
