@@ -622,7 +622,7 @@ Public Class KeisokuMain
                         If .DataAvailable Then
                             Dim bufferSize As Integer
                             bufferSize = .Read(b, 0, b.Length)
-                            ircMsg = ircMsg & System.Text.Encoding.Default.GetString(b).Substring(0, bufferSize)
+                            ircMsg = ircMsg & System.Text.Encoding.Default.GetString(b, 0, bufferSize)
                         ElseIf Not ircMsg Is Nothing Then
 
                             ServerReturn(ircMsg)
@@ -662,6 +662,8 @@ Public Class KeisokuMain
                 End With
 
             Catch ex As Exception
+                objTcpClient.Close()
+                ConnectStatus = "0"
                 MsgBox(ex.Message)
                 Exit Sub
             End Try
@@ -847,7 +849,7 @@ Public Class KeisokuMain
         Dim k As Long = Len(strSJISText)
 
         For i = 1 To k
-            If System.Text.Encoding.GetEncoding("shift-jis").GetByteCount(Mid(strSJISText, i, 1)) <> 0 Then
+            If System.Text.Encoding.GetEncoding("shift-jis").GetByteCount(Mid(strSJISText, i, 1)) > 1 Then
 
                 If hankaku_fg = False Then
                     Result_str = Result_str & Chr(ESC) & "$" & "B"
@@ -1200,6 +1202,7 @@ Public Class KeisokuMain
             Do While (SR.Peek <> -1)
                 Att_Solo_MenberList.Items.Add(SR.ReadLine())
             Loop
+            SR.Close()
 
         Catch ex As Exception
             MsgBox(ex.Message)
@@ -1232,6 +1235,7 @@ Public Class KeisokuMain
             Do While (SR.Peek <> -1)
                 Def_Solo_MenberList.Items.Add(SR.ReadLine())
             Loop
+            SR.Close()
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
