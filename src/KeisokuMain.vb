@@ -1165,9 +1165,9 @@ Public Class KeisokuMain
                 ircSendPrivMessage("＠勝負あり！")
 
 
-                setSoloResulｔ_Wnd.ShowDialog(Me)
-                tmp_str = setSoloResulｔ_Wnd.Get_Result()
-                setSoloResulｔ_Wnd.Dispose()
+                setSoloResult_Wnd.ShowDialog(Me)
+                tmp_str = setSoloResult_Wnd.Get_Result()
+                setSoloResult_Wnd.Dispose()
 
                 Check_WarResult(warType_fg, 1, tmp_str)
 

@@ -16,8 +16,8 @@ Public Class SoloTests
                 main.Solo_Start_Btn.PerformClick()
                 srv.WaitFor("＠曹操　VS　孫権")
                 srv.WaitFor("＠戦闘開始！")
-                WhenShown(GetType(setSoloResulｔ_Wnd).Name, Sub(f)
-                                                              Dim w = DirectCast(f, setSoloResulｔ_Wnd)
+                WhenShown(GetType(setSoloResult_Wnd).Name, Sub(f)
+                                                              Dim w = DirectCast(f, setSoloResult_Wnd)
                                                               w.Att_Menber.Checked = True
                                                               w.commit_SoloWin.PerformClick()
                                                           End Sub)
@@ -31,11 +31,11 @@ Public Class SoloTests
     Public Sub WinnerDialogStaysOpenWithNobodyTicked()
         Run(Sub()
                 Forms.KeisokuMain.Show()
-                Forms.setSoloResulｔ_Wnd.Show()
+                Forms.setSoloResult_Wnd.Show()
                 AnswerMsgBox(DialogResult.OK)
-                Forms.setSoloResulｔ_Wnd.commit_SoloWin.PerformClick()
+                Forms.setSoloResult_Wnd.commit_SoloWin.PerformClick()
                 Assert.Equal("勝利者がチェックされていません！", LastMsgBox)
-                Assert.True(Forms.setSoloResulｔ_Wnd.Visible)
+                Assert.True(Forms.setSoloResult_Wnd.Visible)
             End Sub)
     End Sub
 End Class

@@ -1,6 +1,6 @@
-Public Class setSoloResulｔ_Wnd
+Public Class setSoloResult_Wnd
 
-    Private Sub setSoloResul_Wndt_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub setSoloResult_Wnd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Captions become the names chosen on the main form; Get_Result returns them.
         Att_Menber.Text = CStr(My.Forms.KeisokuMain.Att_Solo_MenberList.SelectedItem)
         Def_Menber.Text = CStr(My.Forms.KeisokuMain.Def_Solo_MenberList.SelectedItem)

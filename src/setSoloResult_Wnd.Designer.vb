@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class setSoloResulｔ_Wnd
+Partial Class setSoloResult_Wnd
     Inherits System.Windows.Forms.Form
 
     'Form は破棄前にクリーンアップ処理 (コンポーネントの一覧をクリーンアップする) をオーバーライドします。
@@ -70,14 +70,14 @@ Partial Class setSoloResulｔ_Wnd
         Me.commit_SoloWin.Text = "決　定"
         Me.commit_SoloWin.UseVisualStyleBackColor = True
         '
-        'setSoloResulｔ_Wnd
+        'setSoloResult_Wnd
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(236, 139)
         Me.Controls.Add(Me.commit_SoloWin)
         Me.Controls.Add(Me.SelWin_Group)
-        Me.Name = "setSoloResulｔ_Wnd"
+        Me.Name = "setSoloResult_Wnd"
         Me.Text = "setSoloResul_Wndt"
         Me.SelWin_Group.ResumeLayout(False)
         Me.SelWin_Group.PerformLayout()
