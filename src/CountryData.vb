@@ -7,7 +7,7 @@ Public Class CountryData
     Private fiter_count As Integer
     Private Hyorou_count As Integer
     Private Taisho_count As Integer
-    Private Ocupied_Time As CommonDef1.Timer ''領土を持っている時間
+    Private Ocupied_Time As CommonDef.Timer ''領土を持っている時間
 
     Public Sub New()
         country_name = "未定義"

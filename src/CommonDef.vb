@@ -1,4 +1,4 @@
-Module CommonDef1
+Module CommonDef
 ''' <summary>
 ''' Value type, so assignment copies both fields.
 ''' </summary>
