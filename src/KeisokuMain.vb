@@ -195,7 +195,6 @@ Public Class KeisokuMain
         ircSendPrivMessage("＠！！！戦闘終了！！！")
 
         Dim tmp_str As String
-        Dim Deli_Char() As String
 
         If WarType = WAR_IKKIUTI Then
             If WinType = 0 Then
@@ -300,7 +299,7 @@ Public Class KeisokuMain
 
     Private Sub Start_btn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Start_btn.Click
 
-        warType_fg = 1
+        warType_fg = WAR_SHUUDAN
 
         Select Case Count_Status
             Case "待機中"
@@ -527,22 +526,19 @@ Public Class KeisokuMain
     End Sub
 
     Public Sub Delgate_SndMsgBox(ByVal msg As String)
-        Dim ar2 As IAsyncResult
         Dim d2 As New SndMsgBoxDelegate(AddressOf WriteMsg_SndMsgBoxDelegate)
 
-        ar2 = BeginInvoke(d2, New Object() {msg})
+        BeginInvoke(d2, New Object() {msg})
     End Sub
 
     Public Sub OutPutMsg(ByVal msg As String)
         '別スレッドだったら、delegate利用
 
-        Dim id As String = System.Threading.Thread.CurrentThread.Name
         If Me.InvokeRequired = True Then
-            Dim ar As IAsyncResult
             Dim d As New OutPutMessageDelegate(AddressOf OutPutMessage)
 
             'delegateの呼び出し
-            ar = BeginInvoke(d, New Object() {msg})
+            BeginInvoke(d, New Object() {msg})
         Else
             OutPutMessage(msg)
         End If
@@ -589,9 +585,9 @@ Public Class KeisokuMain
 
         strNickNo = 0
 
-        strNickName = "NICK KEISOKU_EX" & strNickNo & Chr(13)
-        strUserInfo = "USER guest guest guest :guest" & Chr(13)
-        strJoinChannel = "JOIN " & ircChannelAdd & Chr(13)
+        strNickName = "NICK KEISOKU_EX" & strNickNo & vbCr
+        strUserInfo = "USER guest guest guest :guest" & vbCr
+        strJoinChannel = "JOIN " & ircChannelAdd & vbCr
 
         objTcpClient = New System.Net.Sockets.TcpClient()
         Delgate_SndMsgBox("接続中・・・")
@@ -639,12 +635,7 @@ Public Class KeisokuMain
                                     OutPutMsg(mJISstr)       '文字列を表示する
                                     If warType_fg = WAR_MITUDOMOE Then
                                         '三つ巴だったら、受信処理を行う
-                                        Dim thr As Thread
-
-                                        Dim args As New CheckRecMsgDelegate(AddressOf CheckRecMsg)
-                                        Dim ar As IAsyncResult
-
-                                        ar = BeginInvoke(args, New Object() {mJISstr})
+                                        BeginInvoke(New CheckRecMsgDelegate(AddressOf CheckRecMsg), New Object() {mJISstr})
 
 
                                     End If
@@ -694,7 +685,7 @@ Public Class KeisokuMain
                     Case "433"
                         'ニックネーム使用中
                         strNickNo += 1
-                        strNickName = "NICK KEISOKU_EX" & strNickNo & Chr(13)
+                        strNickName = "NICK KEISOKU_EX" & strNickNo & vbCr
                         ircSendMessage(strNickName)
                         ircSendMessage(strJoinChannel)
                 End Select
@@ -718,8 +709,7 @@ Public Class KeisokuMain
                     Case "魏"
                         If strArray(1).IndexOf(Msg_T_RefText) <> -1 Then
                             res = Gi_Mitu_dat.Del_T_Count()
-                            Dim ar As IAsyncResult
-                            ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Gi_Mitu_dat.Get_T_Count(), 0})
+                            Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Gi_Mitu_dat.Get_T_Count(), 0})
 
                             ircSendPrivMessage("＠魏大将残り：" & Gi_Mitu_dat.Get_T_Count().ToString & "です")
                             If res = 2 Then
@@ -733,15 +723,13 @@ Public Class KeisokuMain
                             End If
                         ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
                             res = Gi_Mitu_dat.Del_H_Count()
-                            Dim ar As IAsyncResult
-                            ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Gi_Mitu_dat.Get_H_Count(), 1})
+                            Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Gi_Mitu_dat.Get_H_Count(), 1})
                             ircSendPrivMessage("＠魏兵糧残り：" & Gi_Mitu_dat.Get_H_Count().ToString & "です")
                         End If
                     Case "呉"
                         If strArray(1).IndexOf(Msg_T_RefText) <> -1 Then
                             res = Go_Mitu_dat.Del_T_Count()
-                            Dim ar As IAsyncResult
-                            ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Go_Mitu_dat.Get_T_Count(), 2})
+                            Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Go_Mitu_dat.Get_T_Count(), 2})
                             ircSendPrivMessage("＠呉大将残り：" & Go_Mitu_dat.Get_T_Count().ToString & "です")
                             If res = 2 Then
                                 Mitu_Active_fg.Go = False
@@ -754,15 +742,13 @@ Public Class KeisokuMain
                             End If
                         ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
                             res = Go_Mitu_dat.Del_H_Count()
-                            Dim ar As IAsyncResult
-                            ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Go_Mitu_dat.Get_H_Count(), 3})
+                            Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Go_Mitu_dat.Get_H_Count(), 3})
                             ircSendPrivMessage("＠呉兵糧残り：" & Go_Mitu_dat.Get_H_Count().ToString & "です")
                         End If
                     Case "蜀"
                         If strArray(1).IndexOf(Msg_T_RefText) <> -1 Then
                             res = Syk_Mitu_dat.Del_T_Count()
-                            Dim ar As IAsyncResult
-                            ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Syk_Mitu_dat.Get_T_Count(), 4})
+                            Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Syk_Mitu_dat.Get_T_Count(), 4})
                             ircSendPrivMessage("＠蜀大将残り：" & Syk_Mitu_dat.Get_T_Count().ToString & "です")
                             If res = 2 Then
                                 Mitu_Active_fg.Syk = False
@@ -775,8 +761,7 @@ Public Class KeisokuMain
                             End If
                         ElseIf strArray(1).IndexOf(Msg_H_RefText) <> -1 Then
                             res = Syk_Mitu_dat.Del_H_Count()
-                            Dim ar As IAsyncResult
-                            ar = Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Syk_Mitu_dat.Get_H_Count(), 5})
+                            Me.BeginInvoke(New WriteTextBoxDelegate(AddressOf WriteTextBox), New Object() {Syk_Mitu_dat.Get_H_Count(), 5})
                             ircSendPrivMessage("＠蜀兵糧残り：" & Syk_Mitu_dat.Get_H_Count().ToString & "です")
                         End If
                 End Select
@@ -786,7 +771,6 @@ Public Class KeisokuMain
 
 
     Private Sub msgSendBtn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles msgSendBtn.Click
-        Dim snd(256) As Byte
         Dim sndMsg As String
 
         sndMsg = "PRIVMSG " & ircChannelAdd & ":" & SndMsgBox.Text & vbCrLf
@@ -977,10 +961,9 @@ Public Class KeisokuMain
     End Sub
 
     Private Sub ircPingTimer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ircPingTimer.Tick
-        Dim snd(50) As Byte
         Dim msg As String
 
-        msg = "PING " & ircChannelAdd & Chr(13)
+        msg = "PING " & ircChannelAdd & vbCr
         ircSendMessage(msg)
     End Sub
 
@@ -1073,8 +1056,6 @@ Public Class KeisokuMain
     End Sub
 
     Private Sub SndMsgBox_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SndMsgBox.KeyDown
-        Dim stmp As String
-
         If e.KeyCode = Keys.Enter Then
 
             ircSendPrivMessage(SndMsgBox.Text)
